@@ -1,0 +1,88 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class Form1Tests
+    Const ErrorMessage = "Error! Please Check Settings and the string entered!!!"
+
+    <Fact>
+    Sub StartsWithItsControlsAndIcon()
+        Using form = ShownForm1()
+            Assert.Equal("Velvalio Crypter/Decrypter", form.Text)
+            Assert.NotNull(form.Icon)
+            Assert.Equal(19, form.Controls.OfType(Of RadioButton).Count)
+            Assert.Equal("Encrypt", form.Button1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub DirectionButtonsSetButton1AndTheDirection()
+        Using form = ShownForm1()
+            form.RadioButton8.PerformClick()
+            Assert.Equal("Decryption Activated", ClickPast(form.Button3))
+            Assert.Equal("Decrypt", form.Button1.Text)
+            form.TextBox1.Text = "SGk="
+            ClickPast(form.Button1)
+            Assert.Equal("Hi", form.TextBox1.Text)
+
+            Assert.Equal("Encryption Activated", ClickPast(form.Button2))
+            Assert.Equal("Encrypt", form.Button1.Text)
+            ClickPast(form.Button1)
+            Assert.Equal("SGk=", form.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub AlgorithmButtonEnablesJustItsFields()
+        Using form = ShownForm1()
+            Dim fields As Control() = {form.TextBox2, form.CheckBox1, form.NumericUpDown1, form.TextBox3}
+            form.RadioButton18.PerformClick()
+            Assert.Equal({True, True, False, False}, fields.Select(Function(c) c.Enabled))
+            form.RadioButton19.PerformClick()
+            Assert.Equal({False, False, True, False}, fields.Select(Function(c) c.Enabled))
+            form.RadioButton21.PerformClick()
+            Assert.Equal({False, False, False, True}, fields.Select(Function(c) c.Enabled))
+            form.RadioButton3.PerformClick()
+            Assert.Equal({False, False, False, False}, fields.Select(Function(c) c.Enabled))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub BadInputShowsTheErrorAndKeepsTheText()
+        Using form = ShownForm1()
+            form.RadioButton8.PerformClick()
+            ClickPast(form.Button3)
+            form.TextBox1.Text = "not Base-64!"
+            Assert.Equal(ErrorMessage, ClickPast(form.Button1))
+            Assert.Equal("not Base-64!", form.TextBox1.Text)
+
+            form.RadioButton22.PerformClick()
+            ClickPast(form.Button2)
+            Assert.Equal(ErrorMessage, ClickPast(form.Button1))
+            Assert.Equal("not Base-64!", form.TextBox1.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Sub AboutShowsNameAndVersionAndOkClosesIt()
+        Using form = ShownForm1()
+            For Each time In {1, 2}
+                form.Button4.PerformClick()
+                Dim about = Application.OpenForms.OfType(Of AboutBox1).Single()
+                Assert.Equal("TalveVia", about.Label1.Text)
+                Assert.Equal("Version " & GetType(Form1).Assembly.GetName().Version.ToString, about.Label2.Text)
+                about.OKButton.PerformClick()
+                Assert.Empty(Application.OpenForms.OfType(Of AboutBox1))
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Sub AlgorithmsGiveTheTextBack()
+        Const Text = "Meet me at 10:45, bring 3 maps & water!"
+        Using form = ShownForm1()
+            form.TextBox3.Text = "Secret key 7"
+            For Each algorithm In {form.RadioButton7, form.RadioButton8, form.RadioButton20, form.RadioButton21, form.RadioButton22}
+                Assert.Equal(Text, RoundTrip(form, algorithm, Text)(1))
+            Next
+        End Using
+    End Sub
+End Class
