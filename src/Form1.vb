@@ -918,15 +918,17 @@ Public Class Form1
         Dim output As New System.Text.StringBuilder
         Dim intKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
         Dim number As Double
-        Dim msg, plus As String
+        Dim msg, temp, plus As String
         Dim i, j, k As Integer
         While i < message.Length
             msg = ""
             plus = ""
             If i > 0 Then plus = "+"
-            For j = i To key.Length / 2
+            For j = i To CInt(i + key.Length / 2) - 1
                 If j < message.Length Then
-                    msg = msg & Hex(Asc(message(j)))
+                    temp = Hex(Asc(message(j)))
+                    If Len(temp) = 1 Then temp = "0" & temp
+                    msg = msg & temp
                 End If
             Next
             number = "&H" & msg
@@ -944,7 +946,12 @@ Public Class Form1
                         number = number * (0.01 * intKey(k))
                 End Select
             Next
-            output.Append(plus & number)
+            ' Fifteen digits do not always hold a chunk of six characters: then all of the number's digits are written.
+            If ARMON64_Decrypt(number, key) = Mid(message, i + 1, j - i) Then
+                output.Append(plus & number)
+            Else
+                output.Append(plus & number.ToString("R"))
+            End If
             i = i + (key.Length / 2)
         End While
 
@@ -956,28 +963,31 @@ Public Class Form1
 
         Dim output As New System.Text.StringBuilder
         Dim intKey() As Byte = System.Text.Encoding.UTF8.GetBytes(key)
+        Dim number As Double
 
-        message = message.Replace(".", ",")
+        message = message.Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         Dim numbers() As String = Split(message, "+")
 
         For i = 0 To numbers.Length - 1
+            number = numbers(i)
             For j = key.Length - 1 To 0 Step -1
                 Select Case j Mod 4
                     Case 0
-                        numbers(i) -= intKey(j)
+                        number -= intKey(j)
                     Case 1
-                        numbers(i) *= intKey(j)
+                        number *= intKey(j)
                     Case 2
-                        numbers(i) += intKey(j)
+                        number += intKey(j)
                     Case 3
-                        numbers(i) /= (0.01 * intKey(j))
+                        number /= (0.01 * intKey(j))
                 End Select
             Next
-            numbers(i) = Hex(Math.Round(Double.Parse(numbers(i))))
+            numbers(i) = Hex(Math.Round(number))
+            If Len(numbers(i)) Mod 2 = 1 Then numbers(i) = "0" & numbers(i)
         Next
 
-        For i = 0 To Join(numbers, " ").Length - 1 Step 2
-            output.Append(Chr("&H" & Join(numbers, " ").Substring(i, 2)))
+        For i = 0 To Join(numbers, "").Length - 1 Step 2
+            output.Append(Chr("&H" & Join(numbers, "").Substring(i, 2)))
         Next
         Return output.ToString
     End Function
@@ -994,9 +1004,11 @@ Public Class Form1
             msg = ""
             plus = ""
             If i > 0 Then plus = ", "
-            For j = i To key.Length / 2
+            For j = i To CInt(i + key.Length / 2) - 1
                 If j < message.Length Then
-                    msg = msg & Hex(Asc(message(j)))
+                    temp = Hex(Asc(message(j)))
+                    If Len(temp) = 1 Then temp = "0" & temp
+                    msg = msg & temp
                 End If
             Next
             number = "&H" & msg
@@ -1030,7 +1042,7 @@ Public Class Form1
 
         Dim numbers() As String = Split(message, ", ")
         For i = 0 To numbers.Length - 1
-            numbers(i) = numbers(i).Replace(".", ",")
+            numbers(i) = numbers(i).Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         Next
         For i = 0 To numbers.Length - 1
             For j = key.Length - 1 To 0 Step -1
@@ -1046,9 +1058,10 @@ Public Class Form1
                 End Select
             Next
             numbers(i) = Hex(Math.Round(Double.Parse(numbers(i))))
+            If Len(numbers(i)) Mod 2 = 1 Then numbers(i) = "0" & numbers(i)
         Next
-        For i = 0 To Join(numbers, " ").Length - 1 Step 2
-            output.Append(Chr("&H" & Join(numbers, " ").Substring(i, 2)))
+        For i = 0 To Join(numbers, "").Length - 1 Step 2
+            output.Append(Chr("&H" & Join(numbers, "").Substring(i, 2)))
         Next
         Return output.ToString
     End Function
@@ -1065,9 +1078,11 @@ Public Class Form1
             msg = ""
             plus = ""
             If i > 0 Then plus = "/"
-            For j = i To key.Length / 3
+            For j = i To CInt(i + key.Length / 3) - 1
                 If j < message.Length Then
-                    msg = msg & Hex(Asc(message(j)))
+                    temp = Hex(Asc(message(j)))
+                    If Len(temp) = 1 Then temp = "0" & temp
+                    msg = msg & temp
                 End If
             Next
             number = "&H" & msg
@@ -1101,7 +1116,7 @@ Public Class Form1
 
         Dim numbers() As String = Split(message, "/")
         For i = 0 To numbers.Length - 1
-            numbers(i) = numbers(i).Replace(".", ",")
+            numbers(i) = numbers(i).Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         Next
         Dim EZIP64 As String
         For i = 0 To numbers.Length - 1
@@ -1118,9 +1133,10 @@ Public Class Form1
                 End Select
             Next
             numbers(i) = Hex(Math.Round(Double.Parse(numbers(i))))
+            If Len(numbers(i)) Mod 2 = 1 Then numbers(i) = "0" & numbers(i)
         Next
-        For i = 0 To Join(numbers, " ").Length - 1 Step 2
-            output.Append(Chr("&H" & Join(numbers, " ").Substring(i, 2)))
+        For i = 0 To Join(numbers, "").Length - 1 Step 2
+            output.Append(Chr("&H" & Join(numbers, "").Substring(i, 2)))
             EZIP64 = output.ToString
         Next
         Return output.ToString
@@ -1137,9 +1153,11 @@ Public Class Form1
             msg = ""
             plus = ""
             If i > 0 Then plus = ", "
-            For j = i To key.Length / 6
+            For j = i To CInt(i + key.Length / 6) - 1
                 If j < message.Length Then
-                    msg = msg & Hex(Asc(message(j)))
+                    temp = Hex(Asc(message(j)))
+                    If Len(temp) = 1 Then temp = "0" & temp
+                    msg = msg & temp
                 End If
             Next
             number = "&H" & msg
@@ -1173,7 +1191,7 @@ Public Class Form1
 
         Dim numbers() As String = Split(message, ", ")
         For i = 0 To numbers.Length - 1
-            numbers(i) = numbers(i).Replace(".", ",")
+            numbers(i) = numbers(i).Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         Next
         For i = 0 To numbers.Length - 1
             For j = key.Length - 1 To 0 Step -1
@@ -1189,9 +1207,10 @@ Public Class Form1
                 End Select
             Next
             numbers(i) = Hex(Math.Round(Double.Parse(numbers(i))))
+            If Len(numbers(i)) Mod 2 = 1 Then numbers(i) = "0" & numbers(i)
         Next
-        For i = 0 To Join(numbers, " ").Length - 1 Step 2
-            output.Append(Chr("&H" & Join(numbers, " ").Substring(i, 2)))
+        For i = 0 To Join(numbers, "").Length - 1 Step 2
+            output.Append(Chr("&H" & Join(numbers, "").Substring(i, 2)))
         Next
         Return output.ToString
     End Function

@@ -1,3 +1,6 @@
+Imports System.Globalization
+Imports System.Threading
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Class Form1Tests
@@ -84,5 +87,29 @@ Public Class Form1Tests
                 Assert.Equal(Text, RoundTrip(form, algorithm, Text)(1))
             Next
         End Using
+    End Sub
+
+    <Theory>
+    <InlineData("RadioButton3", "-0.83052684144819")>
+    <InlineData("RadioButton4", "-0.838463705135538")>
+    <InlineData("RadioButton5", "-126.04234681187")>
+    <InlineData("RadioButton6", "8.22686909577632")>
+    Sub NumberCiphersGiveTheTextBackInEitherCulture(button As String, encryptedH As String)
+        Dim texts = {"H", "Zoe's zebras paid 42.50 euros, right? Yes!", "Line one" & vbCrLf & "line two, 2nd."}
+        Dim culture = Thread.CurrentThread.CurrentCulture
+        Try
+            For Each name In {"en-US", "de-DE"}
+                Thread.CurrentThread.CurrentCulture = New CultureInfo(name)
+                Using form = ShownForm1()
+                    Dim algorithm = CType(form.Controls(button), RadioButton)
+                    Assert.Equal(encryptedH, RoundTrip(form, algorithm, "H")(0))
+                    For Each sample In texts
+                        Assert.Equal(sample, RoundTrip(form, algorithm, sample)(1))
+                    Next
+                End Using
+            Next
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 End Class
