@@ -396,7 +396,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function HAZZ15_Encode(ByVal input As String) As String
         input = Uri.EscapeDataString(input)
@@ -456,7 +456,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function GILA7_Encode(ByVal input As String) As String
         Input = Uri.EscapeDataString(Input)
@@ -517,7 +517,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function ESAB46_Encode(ByVal input As String) As String
         Input = Uri.EscapeDataString(Input)
@@ -577,7 +577,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
 
     Public Function MEGAN35_Encode(ByVal input As String) As String
@@ -701,7 +701,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function TRIPO5_Encode(ByVal input As String) As String
         input = Uri.EscapeDataString(input)
@@ -762,7 +762,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function TIGO3FX_Encode(ByVal input As String) As String
         input = Uri.EscapeDataString(input)
@@ -823,7 +823,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function FERON74_Encode(ByVal input As String) As String
         input = Uri.EscapeDataString(input)
@@ -884,7 +884,7 @@ Public Class Form1
                 output.Append(Chr(b64(2)))
             End If
         Loop While i < input.Length
-        Return output.ToString()
+        Return Uri.UnescapeDataString(output.ToString())
     End Function
     Public Function ZARA128_Encode(ByVal input As String) As String
         Dim output As New Text.StringBuilder

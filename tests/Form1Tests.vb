@@ -112,4 +112,15 @@ Public Class Form1Tests
             Thread.CurrentThread.CurrentCulture = culture
         End Try
     End Sub
+
+    <Fact>
+    Sub OwnAlphabetsGiveTheTextBack()
+        Const Text = "Grüße, Tallinn! 50% off?" & vbCrLf & "Yes."
+        Using form = ShownForm1()
+            For Each algorithm In {form.RadioButton9, form.RadioButton10, form.RadioButton11, form.RadioButton12,
+                                   form.RadioButton13, form.RadioButton15, form.RadioButton16, form.RadioButton17}
+                Assert.Equal(Text, RoundTrip(form, algorithm, Text)(1))
+            Next
+        End Using
+    End Sub
 End Class
