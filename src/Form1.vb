@@ -302,6 +302,10 @@ Public Class Form1
             For i = 0 To splitData.Length - 1
                 splitData(i) = Chr(Hex2Dec(splitData(i)))
             Next
+        Else
+            For i = 0 To splitData.Length - 1
+                splitData(i) = Chr(splitData(i))
+            Next
         End If
         Dim x As Integer
         input = ""
@@ -311,7 +315,7 @@ Public Class Form1
         Return input
     End Function
     Public Function ASCII_Encode(ByVal input As String, ByVal seperator As String) As String
-        Dim splitASCII(input.Length) As String
+        Dim splitASCII(input.Length - 1) As String
         Dim i As Integer
         For i = 0 To input.Length - 1
             splitASCII(i) = Asc(input(i))
@@ -322,12 +326,7 @@ Public Class Form1
             Next i
         End If
 
-        Dim x As Integer
-        input = ""
-        For x = 0 To splitASCII.Length - 1
-            input = input & seperator & splitASCII(x)
-        Next
-        Return input
+        Return Join(splitASCII, seperator)
     End Function
     Function Decimal2Hex(ByVal Dec As Integer) As String
         Return Dec.ToString("X")

@@ -123,4 +123,23 @@ Public Class Form1Tests
             Next
         End Using
     End Sub
+
+    <Fact>
+    Sub AsciiGivesTheTextBackInDecimalAndHex()
+        Const Text = "Hi 2 you!" & vbCrLf & "OK."
+        Using form = ShownForm1()
+            form.TextBox2.Text = ","
+            Assert.Equal({"72,105,32,50,32,121,111,117,33,13,10,79,75,46", Text}, RoundTrip(form, form.RadioButton18, Text))
+            form.CheckBox1.Checked = True
+            Assert.Equal({"48,69,20,32,20,79,6F,75,21,D,A,4F,4B,2E", Text}, RoundTrip(form, form.RadioButton18, Text))
+
+            form.CheckBox1.Checked = False
+            ClickPast(form.Button2)
+            form.TextBox1.Text = Text
+            ClickPast(form.Button1)
+            form.TextBox2.Text = ""
+            ClickPast(form.Button3)
+            Assert.Equal(ErrorMessage, ClickPast(form.Button1))
+        End Using
+    End Sub
 End Class
