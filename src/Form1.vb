@@ -1218,17 +1218,15 @@ Public Class Form1
         Dim LetterASC As Integer
         Dim TextSoFar As String = ""
         Dim TempChar As Char
+        Dim shift As Integer = rotcode Mod 26
+        If Not endecrypt Then shift = 26 - shift
         For X = 0 To InputText.Length - 1
             TempChar = Convert.ToChar(InputText.Substring(X, 1))
             LetterASC = Asc(TempChar)
-            If LetterASC >= 97 And LetterASC <= 109 Then
-                LetterASC = LetterASC + rotcode
-            ElseIf LetterASC >= 110 And LetterASC <= 122 Then
-                LetterASC = LetterASC - rotcode
-            ElseIf LetterASC >= 65 And LetterASC <= 77 Then
-                LetterASC = LetterASC + rotcode
-            ElseIf LetterASC >= 78 And LetterASC <= 90 Then
-                LetterASC = LetterASC - rotcode
+            If LetterASC >= 97 And LetterASC <= 122 Then
+                LetterASC = (LetterASC - 97 + shift) Mod 26 + 97
+            ElseIf LetterASC >= 65 And LetterASC <= 90 Then
+                LetterASC = (LetterASC - 65 + shift) Mod 26 + 65
             End If
             TextSoFar = TextSoFar & ChrW(LetterASC)
         Next X

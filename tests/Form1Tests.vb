@@ -142,4 +142,16 @@ Public Class Form1Tests
             Assert.Equal(ErrorMessage, ClickPast(form.Button1))
         End Using
     End Sub
+
+    <Fact>
+    Sub RotXMovesLettersByTheCountAndBack()
+        Const Text = "Hello, World! xyz 123"
+        Using form = ShownForm1()
+            Assert.Equal({"Ifmmp, Xpsme! yza 123", Text}, RoundTrip(form, form.RadioButton19, Text))
+            form.NumericUpDown1.Value = 13
+            Assert.Equal({"Uryyb, Jbeyq! klm 123", Text}, RoundTrip(form, form.RadioButton19, Text))
+            form.NumericUpDown1.Value = 29
+            Assert.Equal({"Khoor, Zruog! abc 123", Text}, RoundTrip(form, form.RadioButton19, Text))
+        End Using
+    End Sub
 End Class
