@@ -904,10 +904,10 @@ Public Class Form1
     End Function
 
     Public Function BASE64_Encode(ByVal input As String) As String
-        Return Convert.ToBase64String(System.Text.Encoding.ASCII.GetBytes(input))
+        Return Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(input))
     End Function
     Public Function BASE64_Decode(ByVal input As String) As String
-        Return System.Text.Encoding.ASCII.GetString(System.Convert.FromBase64String(input))
+        Return System.Text.Encoding.UTF8.GetString(System.Convert.FromBase64String(input))
     End Function
 
 

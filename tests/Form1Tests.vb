@@ -86,6 +86,7 @@ Public Class Form1Tests
             For Each algorithm In {form.RadioButton7, form.RadioButton8, form.RadioButton20, form.RadioButton21, form.RadioButton22}
                 Assert.Equal(Text, RoundTrip(form, algorithm, Text)(1))
             Next
+            Assert.Equal("Grüße aus Tallinn, 2026?", RoundTrip(form, form.RadioButton8, "Grüße aus Tallinn, 2026?")(1))
         End Using
     End Sub
 
