@@ -285,7 +285,9 @@ Public Class Form1
         Dim EncryptedValue As String
         EncryptedValue = Nothing
         For Code = 1 To TheText.Length
-            If Convert.ToInt32(TheText(Code - 1)) < 128 Then
+            If Convert.ToInt32(TheText(Code - 1)) < 28 Or Convert.ToInt32(TheText(Code - 1)) >= 228 Then
+                EncryptedValue = System.Convert.ToString(Convert.ToInt32(TheText(Code - 1)))
+            ElseIf Convert.ToInt32(TheText(Code - 1)) < 128 Then
                 EncryptedValue = System.Convert.ToString(Convert.ToInt32(TheText(Code - 1)) + 100)
 
             ElseIf Convert.ToInt32(TheText(Code - 1)) > 128 Then
@@ -335,6 +337,7 @@ Public Class Form1
         Try
             Hex2Dec = Convert.ToInt64(Hex, 16)
         Catch ex As Exception
+            Throw
         End Try
     End Function
     Public Function Atom128_Encode(ByVal input As String) As String

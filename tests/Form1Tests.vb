@@ -80,7 +80,7 @@ Public Class Form1Tests
 
     <Fact>
     Sub AlgorithmsGiveTheTextBack()
-        Const Text = "Meet me at 10:45, bring 3 maps & water!"
+        Const Text = "Meet me at 10:45," & vbCrLf & "bring 3 maps & water!"
         Using form = ShownForm1()
             form.TextBox3.Text = "Secret key 7"
             For Each algorithm In {form.RadioButton7, form.RadioButton8, form.RadioButton20, form.RadioButton21, form.RadioButton22}
@@ -133,6 +133,8 @@ Public Class Form1Tests
             Assert.Equal({"72,105,32,50,32,121,111,117,33,13,10,79,75,46", Text}, RoundTrip(form, form.RadioButton18, Text))
             form.CheckBox1.Checked = True
             Assert.Equal({"48,69,20,32,20,79,6F,75,21,D,A,4F,4B,2E", Text}, RoundTrip(form, form.RadioButton18, Text))
+            form.TextBox1.Text = "48,zz,69"
+            Assert.Equal(ErrorMessage, ClickPast(form.Button1))
 
             form.CheckBox1.Checked = False
             ClickPast(form.Button2)
