@@ -189,14 +189,14 @@ Public Class Form1
         x = 0
         While x <= 255
 
-            Dim Keychar As Char = password.Substring(x Mod key_length, 1).ToCharArray()(0)
+            Dim Keychar As Char = password(x Mod key_length)
 
             'Each place of the key array takes the character code of the password at that position,
             'and each place of the state array starts with its own index.
             Key(x) = Asc(Keychar)
 
             State(x) = x
-            System.Math.Max(System.Threading.Interlocked.Increment(x), x - 1)
+            x += 1
         End While
 
         'In this section, we 'scan' the array, swapping each number with another
@@ -213,7 +213,7 @@ Public Class Form1
             swap = State(b)
             State(b) = State(y)
             State(y) = swap
-            System.Math.Max(System.Threading.Interlocked.Increment(b), b - 1)
+            b += 1
         End While
 
         'In this section, we start encrypting! As we cycle through every character
@@ -232,12 +232,12 @@ Public Class Form1
             State(i) = outputnumber
             C_Temp = State((State(Ctr) + State(i)) Mod 256)
 
-            Dim msgChar As Char = message.Substring(x - 1, 1).ToCharArray()(0)
+            Dim msgChar As Char = message(x - 1)
             outputnumber = Asc(msgChar)
 
             SB.Append(Chr(outputnumber Xor C_Temp))
 
-            System.Math.Max(System.Threading.Interlocked.Increment(x), x - 1)
+            x += 1
         End While
 
         'This assigns the rc4 function string our final encrypted/decrypted value :)
