@@ -1120,7 +1120,6 @@ Public Class Form1
         For i = 0 To numbers.Length - 1
             numbers(i) = numbers(i).Replace(".", Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
         Next
-        Dim EZIP64 As String
         For i = 0 To numbers.Length - 1
             For j = key.Length - 1 To 0 Step -1
                 Select Case j Mod 4
@@ -1139,7 +1138,6 @@ Public Class Form1
         Next
         For i = 0 To Join(numbers, "").Length - 1 Step 2
             output.Append(Chr("&H" & Join(numbers, "").Substring(i, 2)))
-            EZIP64 = output.ToString
         Next
         Return output.ToString
     End Function
