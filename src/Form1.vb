@@ -334,11 +334,7 @@ Public Class Form1
         Return Dec.ToString("X")
     End Function
     Function Hex2Dec(ByVal Hex As String) As Long
-        Try
-            Hex2Dec = Convert.ToInt64(Hex, 16)
-        Catch ex As Exception
-            Throw
-        End Try
+        Hex2Dec = Convert.ToInt64(Hex, 16)
     End Function
     Public Function Atom128_Encode(ByVal input As String) As String
         Input = Uri.EscapeDataString(Input)
