@@ -282,18 +282,17 @@ Public Class Form1
 
     Public Function SimpleEncrypt(ByVal TheText As String) As String
         Dim Code As Integer
-        Dim EncryptedValue As String
-        EncryptedValue = Nothing
+        Dim EncryptedValue As Integer
         For Code = 1 To TheText.Length
             If Convert.ToInt32(TheText(Code - 1)) < 28 Or Convert.ToInt32(TheText(Code - 1)) >= 228 Then
-                EncryptedValue = System.Convert.ToString(Convert.ToInt32(TheText(Code - 1)))
+                EncryptedValue = Convert.ToInt32(TheText(Code - 1))
             ElseIf Convert.ToInt32(TheText(Code - 1)) < 128 Then
-                EncryptedValue = System.Convert.ToString(Convert.ToInt32(TheText(Code - 1)) + 100)
+                EncryptedValue = Convert.ToInt32(TheText(Code - 1)) + 100
 
             ElseIf Convert.ToInt32(TheText(Code - 1)) > 128 Then
-                EncryptedValue = System.Convert.ToString(Convert.ToInt32(TheText(Code - 1)) - 100)
+                EncryptedValue = Convert.ToInt32(TheText(Code - 1)) - 100
             End If
-            TheText = TheText.Remove(Code - 1, 1).Insert(Code - 1, ChrW(CInt(EncryptedValue)).ToString)
+            TheText = TheText.Remove(Code - 1, 1).Insert(Code - 1, ChrW(EncryptedValue).ToString)
         Next
         Return TheText
     End Function
