@@ -61,7 +61,7 @@ Public Class Form1
                     TextBox1.Text = ASCII_Encode(TextBox1.Text, TextBox2.Text)
                 End If
                 If mode = "RotX" Then
-                    TextBox1.Text = ROT13Encode(TextBox1.Text)
+                    TextBox1.Text = RotXEncode(TextBox1.Text)
                 End If
                 If mode = "Simple" Then
                     TextBox1.Text = SimpleEncrypt(TextBox1.Text)
@@ -119,7 +119,7 @@ Public Class Form1
                     TextBox1.Text = ASCII_Decode(TextBox1.Text, TextBox2.Text)
                 End If
                 If mode = "RotX" Then
-                    TextBox1.Text = ROT13Encode(TextBox1.Text)
+                    TextBox1.Text = RotXEncode(TextBox1.Text)
                 End If
                 If mode = "Simple" Then
                     TextBox1.Text = SimpleEncrypt(TextBox1.Text)
@@ -1210,7 +1210,7 @@ Public Class Form1
         Return output.ToString
     End Function
 
-    Function ROT13Encode(ByVal InputText As String) As String
+    Function RotXEncode(ByVal InputText As String) As String
         Dim LetterASC As Integer
         Dim TextSoFar As String = ""
         Dim TempChar As Char
@@ -1227,7 +1227,7 @@ Public Class Form1
             TextSoFar = TextSoFar & ChrW(LetterASC)
         Next X
 
-        ROT13Encode = TextSoFar
+        RotXEncode = TextSoFar
     End Function
     Private Sub RadioButton3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton3.CheckedChanged
         mode = "AER-256"
