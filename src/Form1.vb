@@ -1217,7 +1217,7 @@ Public Class Form1
         Dim shift As Integer = rotcode Mod 26
         If Not endecrypt Then shift = 26 - shift
         For X = 0 To InputText.Length - 1
-            TempChar = Convert.ToChar(InputText.Substring(X, 1))
+            TempChar = InputText(X)
             LetterASC = Asc(TempChar)
             If LetterASC >= 97 And LetterASC <= 122 Then
                 LetterASC = (LetterASC - 97 + shift) Mod 26 + 97
